@@ -111,7 +111,8 @@ Public Class FrmMain
         ResultGB.Show()
 
         ResultGB.Text = "Result (" & SelectedAlgorithm.Text & ")"
-        Result.Text = Hasher.ToString
+        ' A failed run leaves the hasher without a hash, so the result stays empty.
+        Result.Text = If(Hasher.Hash Is Nothing, "", Hasher.ToString)
         ResultGB.Enabled = True
 
         SourceFileGB.Enabled = True
