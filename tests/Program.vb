@@ -9,20 +9,20 @@ Friend Module Program
 
     ' Mono's Windows Forms hands background work back to the thread that first made a window, so
     ' every run of the program takes its turn on this one thread.
-    Private ReadOnly Runs As New Concurrent.BlockingCollection(Of Action)
-    Private ReadOnly UiThread As Threading.Thread = StartUiThread()
+    Private ReadOnly Runs As Concurrent.BlockingCollection(Of Action) = StartUiThread()
 
-    Private Function StartUiThread() As Threading.Thread
+    Private Function StartUiThread() As Concurrent.BlockingCollection(Of Action)
+        Dim queue As New Concurrent.BlockingCollection(Of Action)
         Dim ui As New Threading.Thread(
             Sub()
-                For Each runProgram In Runs.GetConsumingEnumerable()
+                For Each runProgram In queue.GetConsumingEnumerable()
                     runProgram()
                 Next
             End Sub)
         ui.IsBackground = True
         ui.SetApartmentState(Threading.ApartmentState.STA)
         ui.Start()
-        Return ui
+        Return queue
     End Function
 
     ''' <summary>
