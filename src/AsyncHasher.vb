@@ -24,8 +24,8 @@ Public Class AsyncHasher
     'False if otherwise
     Private Shared Function ContainsOnlyHEX(ByVal Hash As String) As Boolean
         For Each Chara As Char In Hash
-            ' Only uppercase digits pass, so lowercase checksum text is rejected.
-            If ListOfHexChars.Contains(Chara) = False Then
+            ' Lowercase checksum text passes too, as many tools print it that way.
+            If ListOfHexChars.Contains(Char.ToUpperInvariant(Chara)) = False Then
                 Return False
             End If
         Next

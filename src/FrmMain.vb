@@ -8,9 +8,8 @@ Public Class FrmMain
             If IO.File.Exists(My.Application.CommandLineArgs(0)) = True Then
                 SourceFile.Text = My.Application.CommandLineArgs(0)
                 SelectedAlgorithm.Text = My.Application.CommandLineArgs(1)
-                ' Setting SourceFile first lets its TextChanged handler enable CalculateBtn, since
-                ' PerformClick has no effect while the button is disabled.
-                CalculateBtn.PerformClick()
+                ' The form is not visible yet, so PerformClick would do nothing; call the handler.
+                CalculateBtn_Click(CalculateBtn, EventArgs.Empty)
 
                 If My.Computer.Clipboard.ContainsText = True Then
                     If AsyncHasher.ValidateString(My.Computer.Clipboard.GetText, SelectedAlgorithm.Text) Then
@@ -79,7 +78,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub BGHasher_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BGHasher.DoWork
-        Dim SourceStream As IO.FileStream
+        Dim SourceStream As IO.FileStream = Nothing
         Try
             SourceStream = New IO.FileStream(SourceFile.Text, IO.FileMode.Open, IO.FileAccess.Read)
 
@@ -88,10 +87,10 @@ Public Class FrmMain
 
             Hasher.ComputeHash(SourceStream)
 
-            SourceStream.Close()
-
         Catch ex As Exception
             MsgBox("Internal Error: " & ex.Message, MsgBoxStyle.Critical, "Error")
+        Finally
+            If SourceStream IsNot Nothing Then SourceStream.Close()
         End Try
     End Sub
 

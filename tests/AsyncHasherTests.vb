@@ -40,10 +40,10 @@ Public Class AsyncHasherTests
     End Sub
 
     <Fact>
-    Public Sub ValidateStringTrimsButWantsUpperCaseHexAndAnExactName()
+    Public Sub ValidateStringTrimsAndWantsHexOfEitherCaseAndAnExactName()
         Dim digest = "9E107D9D372BB6826BD81D3542A419D6"
         Assert.True(AsyncHasher.ValidateString(" " & digest & vbCrLf, "MD5"))
-        Assert.False(AsyncHasher.ValidateString(digest.ToLower, "MD5"))
+        Assert.True(AsyncHasher.ValidateString(digest.ToLower, "MD5"))
         Assert.False(AsyncHasher.ValidateString(digest.Replace("E", "G"), "MD5"))
         Assert.False(AsyncHasher.ValidateString(digest, "md5"))
     End Sub

@@ -119,13 +119,13 @@ Public Class FrmMainTests
 
     <Fact>
     Public Sub CommandLineHashesAtOnceAndComparesWithTheClipboard()
-        Clipboard.SetText(Digest("SHA256"))
+        Clipboard.SetText(Digest("SHA256").ToLower)
         Program.Run(New String() {DataFile(), "SHA256"},
             Sub(main)
                 PumpUntil(Function() Find(Of Button)(main, "CalculateBtn").Enabled)
                 Assert.Equal("SHA256", Find(Of ComboBox)(main, "SelectedAlgorithm").Text)
                 Assert.Equal(Digest("SHA256"), Find(Of TextBox)(main, "Result").Text)
-                Assert.Equal(Digest("SHA256"), Find(Of TextBox)(main, "ExpectedValue").Text)
+                Assert.Equal(Digest("SHA256").ToLower, Find(Of TextBox)(main, "ExpectedValue").Text)
                 Assert.True(Find(Of Label)(main, "MatchLbl").Visible)
                 Assert.Equal("Match", Find(Of Label)(main, "MatchLbl").Text)
             End Sub)
