@@ -66,7 +66,7 @@ Public Class AsyncHasher
 
             If FileSize > 0 Then
                 ' Division gives a Double before rounding: 4096 of 10000 bytes reports 41.
-                RaiseEvent UpdateProgress(CInt((TotalBytesRead * 100 / FileSize)))
+                RaiseEvent UpdateProgress(CInt(TotalBytesRead * 100 / FileSize))
             Else
                 ' An empty source has no size to divide by, so it reports complete.
                 RaiseEvent UpdateProgress(100)
